@@ -54,7 +54,7 @@ Public Class frmLicense
         Button2.Enabled = False
 
         Dim sn As String = ""
-        Dim url As String = "https://www.evmeza.com/control/bunker/activate_license/check_license.xml?product_id=" & Licensing.product_id & "&sn=" & Uri.EscapeDataString(txtkey.Text) & "&hid=" & Licensing.hid & "&company_name=" & Uri.EscapeDataString(company_name.Text) & "&country=" & Uri.EscapeDataString(country.Text) & "&phone_number=" & Uri.EscapeDataString(phone_number.Text) & "&place=" & Uri.EscapeDataString(place.Text) & "&email=" & Uri.EscapeDataString(email.Text)
+        Dim url As String = Licensing.license_server & "?product_id=" & Licensing.product_id & "&sn=" & Uri.EscapeDataString(txtkey.Text) & "&hid=" & Licensing.hid & "&company_name=" & Uri.EscapeDataString(company_name.Text) & "&country=" & Uri.EscapeDataString(country.Text) & "&phone_number=" & Uri.EscapeDataString(phone_number.Text) & "&place=" & Uri.EscapeDataString(place.Text) & "&email=" & Uri.EscapeDataString(email.Text)
 
         Try
 
@@ -180,7 +180,7 @@ Public Class frmLicense
                 Licensing.license_key = reg_info.Tables("activationInfo").Rows(0).Item("license_key").ToString
 
 
-                Dim url As String = "https://www.evmeza.com/control/bunker/activate_license/check_license.xml?product_id=" & Licensing.product_id & "&sn=" & Uri.EscapeDataString(Licensing.license_key) & "&hid=" & Licensing.hid & "&fn=" & Uri.EscapeDataString(company_name.Text) & "&mn=" & Uri.EscapeDataString(country.Text) & "&ln=" & Uri.EscapeDataString(phone_number.Text)
+                Dim url As String = Licensing.license_server & "?product_id=" & Licensing.product_id & "&sn=" & Uri.EscapeDataString(Licensing.license_key) & "&hid=" & Licensing.hid & "&fn=" & Uri.EscapeDataString(company_name.Text) & "&mn=" & Uri.EscapeDataString(country.Text) & "&ln=" & Uri.EscapeDataString(phone_number.Text)
 
                 Dim ds As New DataSet
                 ds.ReadXml(url)
