@@ -19,8 +19,9 @@ Public Class LicenseServerTests
         Assert.True(AnswerMessageBox(Sub() window.Button2.PerformClick()))
         Assert.True(WaitFor(Function() Not window.BackgroundWorker1.IsBusy AndAlso window.Button2.Enabled))
         Assert.Equal(602, Licensing.lic_status)
-        Assert.Equal("602", ReadStoredLicence().Item("as_status"))
-        Assert.Equal("KEY TYPED", ReadStoredLicence().Item("license_key"))
+        Dim stored = ReadStoredLicence()
+        Assert.Equal("602", stored.Item("as_status"))
+        Assert.Equal("KEY TYPED", stored.Item("license_key"))
         Assert.Equal("ACTIVATE LICENSE", window.Button2.Text)
         Assert.Equal(0, OpenSplashWindows())
     End Sub
@@ -43,7 +44,8 @@ Public Class LicenseServerTests
         Assert.True(WaitFor(Function() window.Visible AndAlso OpenSplashWindows() = 0))
         Assert.Equal(602, Licensing.lic_status)
         Assert.Equal(1.0, window.Opacity)
-        Assert.Equal("602", ReadStoredLicence().Item("as_status"))
-        Assert.Equal("KEY-RECHECK", ReadStoredLicence().Item("license_key"))
+        Dim stored = ReadStoredLicence()
+        Assert.Equal("602", stored.Item("as_status"))
+        Assert.Equal("KEY-RECHECK", stored.Item("license_key"))
     End Sub
 End Class
