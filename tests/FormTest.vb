@@ -44,14 +44,6 @@ Public MustInherit Class FormTest
         Licensing.EncryptDecryptStreamToFile(Licensing.createRegInfoStream(answer), "<ENCRYPTION_KEY>", LicenceFile, Licensing.CryptoAction.ActionEncrypt, Nothing)
     End Sub
 
-    Protected Shared Function ReadStoredLicence() As DataRow
-        Dim stored = Licensing.DecryptKeyStreamToStream(Licensing.convertFileToMemoryStream(LicenceFile), "<ENCRYPTION_KEY>", Licensing.CryptoAction.ActionDecrypt, Nothing)
-        stored.Position = 0
-        Dim reg_info As New DataSet
-        reg_info.ReadXml(stored)
-        Return reg_info.Tables("activationInfo").Rows(0)
-    End Function
-
     Protected Shared Sub PointServerAtClosedPort()
         Dim probe As New TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()

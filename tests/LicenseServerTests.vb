@@ -19,9 +19,9 @@ Public Class LicenseServerTests
         Assert.True(AnswerMessageBox(Sub() window.Button2.PerformClick()))
         Assert.True(WaitFor(Function() Not window.BackgroundWorker1.IsBusy AndAlso window.Button2.Enabled))
         Assert.Equal(602, Licensing.lic_status)
-        Dim stored = ReadStoredLicence()
-        Assert.Equal("602", stored.Item("as_status"))
-        Assert.Equal("KEY TYPED", stored.Item("license_key"))
+        Licensing.checkLicense()
+        Assert.Equal(602, Licensing.lic_status)
+        Assert.Equal("KEY TYPED", Licensing.license_key)
         Assert.Equal("ACTIVATE LICENSE", window.Button2.Text)
         Assert.Equal(0, OpenSplashWindows())
     End Sub
@@ -44,8 +44,8 @@ Public Class LicenseServerTests
         Assert.True(WaitFor(Function() window.Visible AndAlso OpenSplashWindows() = 0))
         Assert.Equal(602, Licensing.lic_status)
         Assert.Equal(1.0, window.Opacity)
-        Dim stored = ReadStoredLicence()
-        Assert.Equal("602", stored.Item("as_status"))
-        Assert.Equal("KEY-RECHECK", stored.Item("license_key"))
+        Licensing.checkLicense()
+        Assert.Equal(602, Licensing.lic_status)
+        Assert.Equal("KEY-RECHECK", Licensing.license_key)
     End Sub
 End Class

@@ -7,7 +7,11 @@ Public Class LicensingTests
     <Fact>
     Public Sub StoredLicenceReadsBackAndIsNotPlainText()
         StoreLicence(601, "KEY-ROUND-TRIP", #2027-01-31#)
-        Dim row = ReadStoredLicence()
+        Dim stored = Licensing.DecryptKeyStreamToStream(Licensing.convertFileToMemoryStream(LicenceFile), "<ENCRYPTION_KEY>", Licensing.CryptoAction.ActionDecrypt, Nothing)
+        stored.Position = 0
+        Dim reg_info As New DataSet
+        reg_info.ReadXml(stored)
+        Dim row = reg_info.Tables("activationInfo").Rows(0)
         Assert.Equal("601", row.Item("as_status"))
         Assert.Equal("KEY-ROUND-TRIP", row.Item("license_key"))
         Assert.DoesNotContain("KEY-ROUND-TRIP", Encoding.UTF8.GetString(File.ReadAllBytes(LicenceFile)))
