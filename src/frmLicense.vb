@@ -155,7 +155,7 @@ Public Class frmLicense
     End Sub
 
 
-    Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmLicense_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Control.CheckForIllegalCrossThreadCalls = False
     End Sub
 
